@@ -56,7 +56,7 @@ Namespace ColorRichTextBox
 		End Property
 
 		Public Sub RecolorEntireText()
-			ColorRange(0, m_rtb.TextLength)
+			ColorRange(m_rtb.Text, 0, m_rtb.TextLength)
 		End Sub
 
 		Private Sub m_rtb_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles m_rtb.TextChanged
@@ -66,21 +66,21 @@ Namespace ColorRichTextBox
 			Dim iStart As Integer = If(iPos = 0, 0, sText.LastIndexOf(ControlChars.Lf, iPos - 1) + 1)
 			Dim iEnd As Integer = sText.IndexOf(ControlChars.Lf, iPos)
 			If iEnd < 0 Then iEnd = sText.Length
-			ColorRange(iStart, iEnd - iStart)
+			ColorRange(sText, iStart, iEnd - iStart)
 		End Sub
 
 		''' <summary>
 		''' Gives the range the plain text colour and, while ColorCode is on, its keywords, comments and
 		''' strings their own; the caret and selection are put back afterwards.
 		''' </summary>
-		Private Sub ColorRange(ByVal iStart As Integer, ByVal iLength As Integer)
+		Private Sub ColorRange(ByVal sText As String, ByVal iStart As Integer, ByVal iLength As Integer)
 			Dim iSelStart As Integer = m_rtb.SelectionStart
 			Dim iSelLength As Integer = m_rtb.SelectionLength
 			m_Coloring = True
 			m_rtb.Select(iStart, iLength)
 			m_rtb.SelectionColor = m_Schema.TextColor
 			If m_ColorCode Then
-				For Each oMatch As Match In m_Regex.Matches(m_rtb.Text.Substring(iStart, iLength))
+				For Each oMatch As Match In m_Regex.Matches(sText.Substring(iStart, iLength))
 					m_rtb.Select(iStart + oMatch.Index, oMatch.Length)
 					If oMatch.Groups("s").Success Then
 						m_rtb.SelectionColor = m_Schema.StringColor
