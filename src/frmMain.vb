@@ -61,7 +61,7 @@ Partial Public Class frmMain
 	If (frmSelect.ShowDialog = DialogResult.OK) Then
 		'create a filestream to the selected file
 		FileStream = New StreamReader(frmSelect.FileName)
-
+		Try
 		'First set the colortext to false
 		'This prevents a TEXT_CHANGED event from firing and 
 		'the recoloring routine from firing as a result.
@@ -81,7 +81,9 @@ Partial Public Class frmMain
 		tsSpan = New TimeSpan(Now.Ticks - lCurrentTicks)
 		lblTime.Text = "Carrega Arquivo: " & (tsSpan.TotalMilliseconds / 1000) & " segs."
 
-		FileStream.Close()
+		Finally
+			FileStream.Close()
+		End Try
 	End If
 	End Sub
 
