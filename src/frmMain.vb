@@ -119,6 +119,7 @@ Partial Public Class frmMain
 	frmSchema.ShowDialog()
 	' This runs however the dialog was closed, because its result is not checked.
 	m_ColorRTB.ColorSchema = New ColorRichTextBox.clsColorRichTextBoxSchema(frmSchema.m_Schema)
+	frmSchema.Dispose()
 	End Sub
 
 	Private Sub cmdExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdExit.Click
